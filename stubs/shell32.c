@@ -6,12 +6,10 @@
 int SHGetPathFromIDList(const unsigned char *pidl, char *path)
 {
     int length = 0;
-    while (pidl[0] | pidl[1] << 8) {
-        int size = pidl[0] | pidl[1] << 8;
+    for (int size; (size = pidl[0] | pidl[1] << 8) != 0; pidl += size) {
         path[length++] = '/';
         for (int i = 2; i < size; i++)
             path[length++] = (char)pidl[i];
-        pidl += size;
     }
     path[length] = '\0';
     return length > 0;
