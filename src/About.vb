@@ -48,7 +48,7 @@ Public Class About
             Dim lang As String
             Dim dt As String
 
-            reghash = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\\E-AddChecker\\Version", True)
+            reghash = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\\E-AddChecker\\Version")
             lang = reghash.GetValue("language")
 
             reghash.Close()
